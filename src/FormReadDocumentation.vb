@@ -39,6 +39,8 @@ Public Class FormReadDocumentation
                     Dim sMsg As String = "Adobe Reader is required to view documentation. " & vbCrLf & vbCrLf & _
                            "Please visit Adobe's website at http://www.adobe.com to download Adobe Reader after the installation is complete." & vbCrLf
                     nRespose = MsgBox(sMsg, MsgBoxStyle.Exclamation, Text)
+                Else
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Calmeren Setup")
                 End If
             Else
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Calmeren Setup")

@@ -102,8 +102,18 @@ Public Class FormReadDocumentationTests
     End Sub
 
     <Fact>
-    Public Sub OkOnAGuideThatCannotBeOpenedStillCloses()
-        Choose(Nothing, "OK_Button")
+    Public Sub OkOnAGuideThatCannotBeOpenedSaysWhyAndCloses()
+        Dim caption As String = Nothing
+        Using closer As New Timer With {.Interval = 100}
+            AddHandler closer.Tick, Sub()
+                                        For Each shown As Form In Application.OpenForms
+                                            If TypeOf shown IsNot FormReadDocumentation Then caption = shown.Text : shown.Close() : Exit For
+                                        Next
+                                    End Sub
+            closer.Start()
+            Choose(Nothing, "OK_Button")
+        End Using
+        Assert.Equal("Calmeren Setup", caption)
     End Sub
 
     <Fact>
