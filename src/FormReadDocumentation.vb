@@ -14,7 +14,6 @@ Public Class FormReadDocumentation
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Dim sFilePath As String
-        Dim nRespose As DialogResult
 
         Try
             If optViewQuickGuide.Checked Then
@@ -38,7 +37,7 @@ Public Class FormReadDocumentation
                     ' Adobe Reader not installed.
                     Dim sMsg As String = "Adobe Reader is required to view documentation. " & vbCrLf & vbCrLf & _
                            "Please visit Adobe's website at http://www.adobe.com to download Adobe Reader after the installation is complete." & vbCrLf
-                    nRespose = MsgBox(sMsg, MsgBoxStyle.Exclamation, Text)
+                    MsgBox(sMsg, MsgBoxStyle.Exclamation, Text)
                 Else
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Calmeren Setup")
                 End If
