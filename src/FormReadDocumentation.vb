@@ -31,7 +31,7 @@ Public Class FormReadDocumentation
                 Process.Start(sFilePath)
             End If
         Catch ex As Exception
-            If ex.GetType().Name = "Win32Exception" Then
+            If TypeOf ex Is Win32Exception Then
                 Dim ex32 As Win32Exception = CType(ex, Win32Exception)
                 If ex32.NativeErrorCode = 1155 Then
                     ' Adobe Reader not installed.
